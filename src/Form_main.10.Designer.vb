@@ -1,0 +1,54 @@
+Partial Class Form_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox_Server1 As TextBox
+    Friend WithEvents Label_server1 As Label
+    Friend WithEvents TextBox_Sirena_Len As TextBox
+    Friend WithEvents Label_sirena_len As Label
+    Friend WithEvents TextBox_vxod_timeout As TextBox
+    Friend WithEvents Label_vxod_timeout As Label
+    Friend WithEvents TextBox_filtr_len As TextBox
+    Friend WithEvents Label_filtr_len As Label
+    Friend WithEvents TextBox_filtr_AKB_len As TextBox
+    Friend WithEvents Label_filtr_AKB_len As Label
+    Friend WithEvents TextBox_radio_timeout As TextBox
+    Friend WithEvents Label_radio_timeout As Label
+    Friend WithEvents CheckBox_termo_24h As CheckBox
+    Friend WithEvents CheckBox_termo_silent As CheckBox
+    Friend WithEvents CheckBox_output_gr8 As CheckBox
+    Friend WithEvents CheckBox_output_gr7 As CheckBox
+    Friend WithEvents CheckBox_output_gr6 As CheckBox
+    Friend WithEvents CheckBox_output_gr5 As CheckBox
+    Friend WithEvents CheckBox_output_gr4 As CheckBox
+    Friend WithEvents CheckBox_output_gr3 As CheckBox
+    Friend WithEvents CheckBox_output_gr2 As CheckBox
+    Friend WithEvents CheckBox_output_gr1 As CheckBox
+    Friend WithEvents Label_output_group_trevoga As Label
+    Friend WithEvents TextBox_output_len As TextBox
+    Friend WithEvents Label_output_len As Label
+    Friend WithEvents Label_invert As Label
+    Friend WithEvents ComboBox_invert As ComboBox
+    Friend WithEvents CheckBox_vxod_norma_event As CheckBox
+    Friend WithEvents TextBox_balance_ussd As TextBox
+    Friend WithEvents TextBox_balance_level As TextBox
+    Friend WithEvents CheckBox_dtmf_owner_denied As CheckBox
+    Friend WithEvents CheckBox_sms_owner_denied As CheckBox
+    Friend WithEvents CheckBox_dtmf_not_owner_denied As CheckBox
+    Friend WithEvents CheckBox_sms_not_owner_denied As CheckBox
+    Friend WithEvents Label_output_group_armed As Label
+    Friend WithEvents Label_balance_ussd As Label
+    Friend WithEvents Label_balance_level As Label
+    Friend WithEvents CheckBox_ring_vxod As CheckBox
+    Friend WithEvents CheckBox_sms_vxod As CheckBox
+    Friend WithEvents CheckBox_ring_radio As CheckBox
+    Friend WithEvents CheckBox_sms_radio As CheckBox
+    Friend WithEvents CheckBox_owner_sms_jumming As CheckBox
+    Friend WithEvents TextBox_jumming_beep As TextBox
+    Friend WithEvents Label_jumming_beep As Label
+    Friend WithEvents TextBox_external_bbp As TextBox
+    Friend WithEvents Label_external_bbp As Label
+    Friend WithEvents Label_input_2_state As Label
+    Friend WithEvents Label_input_1_state As Label
+    Friend WithEvents Label_input_8_state As Label
+    Friend WithEvents Label_input_7_state As Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class Form_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox_vxod_norma_event_ext As CheckBox
+    Friend WithEvents Label_invert_ext As Label
+    Friend WithEvents ComboBox_invert_ext As ComboBox
+    Friend WithEvents TextBox_vxod_timeout_ext As TextBox
+    Friend WithEvents Label_vxod_timeout_ext As Label
+    Friend WithEvents TextBox_filtr_len_ext As TextBox
+    Friend WithEvents Label_filtr_len_ext As Label
+    Friend WithEvents TextBox_vxod_no_ext As TextBox
+    Friend WithEvents TextBox_vxod_ok_ext As TextBox
+    Friend WithEvents Label_vxod_no_ext As Label
+    Friend WithEvents Label_vxod_ok_ext As Label
+    Friend WithEvents Label_vxod_delay_ext As Label
+    Friend WithEvents CheckBox_vxod_24h_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_silent_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr8_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr7_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr6_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr5_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr4_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr3_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr2_ext As CheckBox
+    Friend WithEvents CheckBox_vxod_gr1_ext As CheckBox
+    Friend WithEvents Label_vxod_gr_ext As Label
+    Friend WithEvents Label_input_ext As Label
+    Friend WithEvents TabPage_ext_output As TabPage
+    Friend WithEvents Label_wired_vxod_ext As Label
+    Friend WithEvents CheckBox_invert_output_ext As CheckBox
+    Friend WithEvents Label_output_group_armed_ext As Label
+    Friend WithEvents CheckBox_output_gr8_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr7_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr6_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr5_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr4_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr3_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr2_ext As CheckBox
+    Friend WithEvents CheckBox_output_gr1_ext As CheckBox
+    Friend WithEvents Label_output_group_trevoga_ext As Label
+    Friend WithEvents TextBox_output_len_ext As TextBox
+    Friend WithEvents Label_output_len_ext As Label
+    Friend WithEvents Label_output_function_ext As Label
+    Friend WithEvents ComboBox_out_function_ext As ComboBox
+    Friend WithEvents Label_output_ext As Label
+    Friend WithEvents Label_check_group_ext As Label
+    Friend WithEvents DataGridView_ext_board As DataGridView
+    Friend WithEvents ext1_input As DataGridViewTextBoxColumn
+    Friend WithEvents ext1_output As DataGridViewTextBoxColumn
+    Friend WithEvents ext2_input As DataGridViewTextBoxColumn
+    Friend WithEvents ext2_output As DataGridViewTextBoxColumn
+    Friend WithEvents ext3_input As DataGridViewTextBoxColumn
+End Class

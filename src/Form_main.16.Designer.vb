@@ -1,0 +1,54 @@
+Partial Class Form_main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_acc_capacity As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_acc_capacity As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox_GPRS As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_wifi As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_wifi_password As System.Windows.Forms.Label
+    Friend WithEvents TextBox_SSID As System.Windows.Forms.TextBox
+    Friend WithEvents Label_wifi_ssid As System.Windows.Forms.Label
+    Friend WithEvents TextBox_wifi_password As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox_sirena As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_kbm As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_1w1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label_sockets As System.Windows.Forms.Label
+    Friend WithEvents DataGridView_sockets As System.Windows.Forms.DataGridView
+    Friend WithEvents socket_blk1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents socket_blk2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents socket_blk3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents socket_blk4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabPage_ext0_input As System.Windows.Forms.TabPage
+    Friend WithEvents TextBox_vxod_delay_ext0 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox_vxod_proxodnoi_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_kz_obriv_24h_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_vxod_mode_ext0 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_vxod_mode_ext0 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_vxod_type_ext0 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label_vxod_type_ext0 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_ring_vxod_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_sms_vxod_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_norma_event_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_invert_ext0 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_invert_ext0 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_vxod_timeout_ext0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label_vxod_timeout_ext0 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_filtr_len_ext0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label_filtr_len_ext0 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_vxod_no_ext0 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_vxod_ok_ext0 As System.Windows.Forms.TextBox
+    Friend WithEvents Label_vxod_no_ext0 As System.Windows.Forms.Label
+    Friend WithEvents Label_vxod_ok_ext0 As System.Windows.Forms.Label
+    Friend WithEvents Label_vxod_delay_ext0 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_vxod_24h_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_silent_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr8_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr7_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr6_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr5_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr4_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr3_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr2_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_vxod_gr1_ext0 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_vxod_gr_ext0 As System.Windows.Forms.Label
+End Class
