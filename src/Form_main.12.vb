@@ -3,13 +3,6 @@ Imports System.Net
 Partial Public Class Form_main
     Inherits System.Windows.Forms.Form
 
-    Const FTP_URI As String = "ftp://files.config-store.example/config/"
-    Const OWNER8_PHONE_W8 = &H40
-    Const PIN_CODE_W1 = &H41
-    Const OUTPUT_STATE_W = &H44
-    Const RADIO_1_MIN_MAX_W = &H45
-    Const RADIO_16_MIN_MAX_W = &H54
-    Const IN_7_8_GROUP_W = &HFF
 
     Friend WithEvents LinkLabel_tcp_server_midalio As LinkLabel
 

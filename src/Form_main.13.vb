@@ -13,15 +13,6 @@ Partial Public Class Form_main
 
     '------------------------------------------debug-------------------------------------
 
-    ''' <summary>
-    ''' Values are 64, 65, 68, 69 and 84. Three of them also serve as marker bytes in the downloaded
-    ''' file, so changing them changes which files are accepted.
-    ''' </summary>
-    Const OWNER8_PHONE_W8 As Integer = 64 + 1 * 0
-    Const PIN_CODE_W1 As Integer = 64 + 1 * 1
-    Const OUTPUT_STATE_W As Integer = 64 + 1 * 4
-    Const RADIO_1_MIN_MAX_W As Integer = 64 + 1 * 5
-    Const RADIO_16_MIN_MAX_W As Integer = 64 + 1 * 20
 
 #Disable Warning IDE1006 ' Стили именования
 #Enable Warning IDE1006 ' Стили именования

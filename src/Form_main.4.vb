@@ -286,8 +286,8 @@ Partial Public Class Form_main
             ToolTip1.SetToolTip(TextBox_force_code, str)
             ToolTip1.SetToolTip(Label_force_code, str)
             str = "Секретный код исключительно для постановки/снятия охраны (через смс, клавиатуру ОКО-КВМ). ОБЯЗАТЕЛЬНО 4 ЦИФРЫ!!!"
-            ToolTip1.SetToolTip(TextBox_midalio_kb_code, str)
-            ToolTip1.SetToolTip(Label_midalio_kb_code, str)
+            ToolTip1.SetToolTip(TextBox_oko_kb_code, str)
+            ToolTip1.SetToolTip(Label_oko_kb_code, str)
 
             str = "Установить задержку постановки на охрану по входу (ключи IButton или релейная клавиатура) - порт 1Wire"
             ' For device type index 2, the 1-Wire arm-delay text is replaced rather than extended,

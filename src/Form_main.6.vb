@@ -9,14 +9,6 @@ Partial Public Class Form_main
 #End Region
 #Region "Config_Iinstrument Cfg"
 
-    ''' <summary>
-    ''' Used below only as the numeric bound &amp;H40 in the printable-character checks.
-    ''' </summary>
-    Private Const OWNER8_PHONE_W8 = &H40
-    ''' <summary>
-    ''' Used below only as the numeric bound &amp;H41 in the printable-character checks.
-    ''' </summary>
-    Private Const PIN_CODE_W1 = &H41
 #End Region
 
     Private Sub CheckBox_vxod_gr8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_vxod_gr8.CheckedChanged

@@ -30,8 +30,8 @@ Partial Public Class Form_main
     Private SWchecked As Boolean
     Private connClient As ConnectedClient
     ' Data queue for incoming data.
-    Private DataQueue As Queue
-    Private clients As List(Of ConnectedClient)
+    Private DataQueue As Queue = Queue.Synchronized(New Queue)
+    Private clients As New List(Of ConnectedClient)
     ''' <summary>
     ''' END_OF_LINE is the two-character CR LF pair.
     ''' </summary>
