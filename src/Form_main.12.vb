@@ -308,9 +308,9 @@ Partial Public Class Form_main
     ''' The link target is set on every click, just before it is opened with the system's default
     ''' handler.
     ''' </summary>
-    Private Sub LinkLabel_tcp_server_midalio_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel_tcp_server_midalio.LinkClicked
-        LinkLabel_tcp_server_midalio.Links(0).LinkData = "http://monitor.alarm-relay.example/update/monitor/"
-        LinkLabel_tcp_server_midalio.Links(0).Visited = True
+    Private Sub LinkLabel_tcp_server_midalio_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel_tcp_server_oko.LinkClicked
+        LinkLabel_tcp_server_oko.Links(0).LinkData = "http://monitor.alarm-relay.example/update/monitor/"
+        LinkLabel_tcp_server_oko.Links(0).Visited = True
         System.Diagnostics.Process.Start(e.Link.LinkData.ToString())
     End Sub
 

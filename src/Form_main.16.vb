@@ -1,10 +1,9 @@
 Partial Public Class Form_main
 
     ''' <summary>
-    ''' CheckBox_expert_2 drives bit 8, CheckBox_expert_3 bit 4, CheckBox_expert_4 bit 2 and
-    ''' CheckBox_expert_5 bit 1. None of these handlers sets bit 16 from a checkbox. CheckedChanged
-    ''' also fires when code assigns Checked, so filling the boxes for a sensor writes the code back
-    ''' as well.
+    ''' CheckBox_expert_1 drives bit 16, CheckBox_expert_2 bit 8, CheckBox_expert_3 bit 4,
+    ''' CheckBox_expert_4 bit 2 and CheckBox_expert_5 bit 1. CheckedChanged also fires when code
+    ''' assigns Checked, so filling the boxes for a sensor writes the code back as well.
     ''' </summary>
     Private Sub CheckBox_expert_2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_expert_2.CheckedChanged
         Try
