@@ -117,6 +117,8 @@ Partial Public Class Form_main
                     CheckBox_block_arm, CheckBox_arm_wireless_control, CheckBox_clear_buffer, CheckBox_arm_wire_control, CheckBox_gprs_on, CheckBox_arm_silent}
                 box.Checked = False
             Next
+            ' Analog input 1 and the tamper are the two settings of one box pair.
+            CheckBox_adc1.Checked = True
             TextBox_ID.Text = "0001"
             TextBox_tx_code.Text = "00000"
             TextBox_code.Text = "1234"
