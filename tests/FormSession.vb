@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-
 ''' <summary>
 ''' One run of the program's main window for a test: the form as the program makes it, shown so
 ''' that its Load runs, its private members, and answers to the dialogs it opens. Message boxes

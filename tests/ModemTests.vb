@@ -1,5 +1,3 @@
-Imports System.Diagnostics
-
 ''' <summary>
 ''' The main window against the stand-in modem on a serial pty pair (socat), driven through its
 ''' buttons and port list. The stand-in is MODEM_STANDIN, run with Mono.

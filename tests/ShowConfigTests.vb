@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' show_config, the inverse of refresh_config: the round trip, opening a settings file, and the
 ''' record, bit, text and number encodings it reads.
