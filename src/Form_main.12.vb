@@ -3,7 +3,6 @@ Imports System.Net
 Partial Public Class Form_main
     Inherits System.Windows.Forms.Form
 
-
     Friend WithEvents LinkLabel_tcp_server_midalio As LinkLabel
 
     ''' <summary>

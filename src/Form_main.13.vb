@@ -13,7 +13,6 @@ Partial Public Class Form_main
 
     '------------------------------------------debug-------------------------------------
 
-
 #Disable Warning IDE1006 ' Стили именования
 #Enable Warning IDE1006 ' Стили именования
 
