@@ -1,12 +1,13 @@
 ''' <summary>
 ''' The serial link to the modem. The port is read on a background thread of its own, because
-''' Mono never raises SerialPort.DataReceived, and each chunk read is handed on through
-''' DataReceived, one at a time and in order.
+''' Mono never raises SerialPort.DataReceived. Each chunk read is handed on through DataReceived
+''' on the thread that made the COM_port (the window's), one at a time and in order.
 ''' </summary>
 Public Class COM_port
     Private mPort As IO.Ports.SerialPort
     Private readThread As System.Threading.Thread
     Private closing As Boolean
+    Private ReadOnly owner As System.Threading.SynchronizationContext = System.Threading.SynchronizationContext.Current
 
     Public Event DataReceived(ByVal RXBuffer As Byte(), ByVal len As Integer)
 
@@ -58,7 +59,7 @@ Public Class COM_port
                 Exit Do
             End Try
             If len > 0 And Not closing Then
-                RaiseEvent DataReceived(RXBuffer, len)
+                owner.Send(Sub() RaiseEvent DataReceived(RXBuffer, len), Nothing)
             End If
         Loop
     End Sub

@@ -162,8 +162,12 @@ Public Class ModemTests
             session.StartModem(session.Image())
             session.OpenPort()
             form.TabControl2.SelectedTab = form.TabPage8
+            ' The thread of every change to the visible box: the window's own, or it freezes.
+            Dim threads As New Concurrent.ConcurrentQueue(Of Integer)
+            AddHandler form.RichTextBox1_.TextChanged, Sub() threads.Enqueue(Thread.CurrentThread.ManagedThreadId)
             form.Button_start_.PerformClick()
             Assert.True(FormSession.WaitFor(Function() form.Label_GSM_level_.Text.Contains("RSSI=20") And form.RichTextBox1_.Text.Contains("tick 2")))
+            Assert.All(threads, Sub(id) Assert.Equal(Thread.CurrentThread.ManagedThreadId, id))
             Assert.Contains("ВЫСОКИЙ", form.Label_GSM_level_.Text)
             form.Button_stop_.PerformClick()
             FormSession.Pump(1500)
