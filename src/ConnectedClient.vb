@@ -37,6 +37,7 @@ Public Class ConnectedClient
             InStream = New Byte(512) {}
             Dim SB As New System.Text.StringBuilder
             Dim endOfStream As Boolean = False
+            Dim utf8Decoder As System.Text.Decoder = System.Text.Encoding.UTF8.GetDecoder()
             Do
                 'this is blocking so the current
                 'thread can handle all the network connection
@@ -49,7 +50,9 @@ Public Class ConnectedClient
                     endOfStream = True
                 End Try
                 If DataLength > 0 And endOfStream = False Then
-                    Dim tempString As String = System.Text.Encoding.UTF8.GetString(InStream, 0, DataLength)
+                    Dim tempChars As Char() = New Char(utf8Decoder.GetCharCount(InStream, 0, DataLength)) {}
+                    Dim charCount As Integer = utf8Decoder.GetChars(InStream, 0, DataLength, tempChars, 0)
+                    Dim tempString As String = New String(tempChars, 0, charCount)
                     If tempString.IndexOf(MESSAGE_DELIMITER) > -1 Then
                         'Final part of message.
                         Dim lines As String()
