@@ -33,9 +33,9 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_Sirena_Len.Text = "60"
                 Else
-                    ' A digit string past Integer range makes CInt throw. The Catch shows the
-                    ' message and the text stays as typed.
-                    If (CInt(s) > 65535) Then
+                    ' A digit string with more than five significant digits is past the range,
+                    ' so it is reset to the default before CInt is reached.
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > 65535) Then
                         TextBox_Sirena_Len.Text = "60"
                     End If
                 End If
