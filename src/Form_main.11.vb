@@ -136,8 +136,8 @@ Partial Public Class Form_main
                         Exit For
                     End If
                 Next
-                ' Only a literal "0" is caught here. Text such as "00" passes and is stored as 0.
-                If temp_ = "" Or temp_ = "0" Then
+                ' Any all-zero text, such as "0" or "00", is caught here.
+                If temp_.TrimStart("0"c) = "" Then
                     TextBox_radio_hyst.Text = "2"
                 Else
                     If CInt(temp_) > IN_7_8_GROUP_W Then
@@ -177,7 +177,7 @@ Partial Public Class Form_main
                         Exit For
                     End If
                 Next
-                If temp_ = "" Or temp_ = "0" Then
+                If temp_.TrimStart("0"c) = "" Then
                     TextBox_termo_hyst.Text = "2"
                 Else
                     If CInt(temp_) > IN_7_8_GROUP_W Then
