@@ -407,6 +407,7 @@ Partial Public Class Form_main
             ftpRequest.Credentials = New System.Net.NetworkCredential(ftpusername, ftppassword)
 
             Dim ftpResponse As FtpWebResponse = ftpRequest.GetResponse
+            ftpResponse.Close()
 
         Catch ex As Exception
             Return
@@ -457,9 +458,10 @@ Partial Public Class Form_main
         Dim downLoadFileStream = client.DownloadData(URI)
 
         Try
-            Dim writeFile As IO.FileStream = IO.File.Create(downloadpath)
-            writeFile.Write(downLoadFileStream, 0, downLoadFileStream.Length)
-            writeFile.Close()
+            Using writeFile As IO.FileStream = IO.File.Create(downloadpath)
+                writeFile.Write(downLoadFileStream, 0, downLoadFileStream.Length)
+                writeFile.Close()
+            End Using
         Catch ex As Exception
             Return
         End Try
