@@ -400,6 +400,7 @@ sysparam_ini:
                 Catch ex As Exception
 
                 End Try
+                Dim client = New TcpClient(online_server, online_server_port)
                 connected = True
                 Button_download.Enabled = True
                 Button_upload.Enabled = True
@@ -412,7 +413,6 @@ sysparam_ini:
                 Label_current_data.Visible = True
                 Label_current_data.Text = ""
 
-                Dim client = New TcpClient(online_server, online_server_port)
                 connClient = New ConnectedClient(client, Me, True)
                 AddHandler connClient.dataReceived, AddressOf messageReceived
                 clients.Add(connClient)
