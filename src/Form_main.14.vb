@@ -548,14 +548,16 @@ Partial Public Class Form_main
 
                     ' Voltage is opora × 10 × raw / 0x0FFF (4095). A raw value of 0FFF shows opora
                     ' × 10, and 0800 shows about opora × 5. Format rounds to one decimal.
-                    Label_power.Text = "Питание прибора, В: " & Format(opora_10 * 10 * CInt("&H" & adc1) / CInt("&H" & adc_scale), "0.0")
-                    ' ACC voltage is added only when the combo index is 1 or below, which includes
-                    ' -1 when nothing is selected.
-                    If (Not ComboBox_device_type.SelectedIndex > 1) Then Label_power.Text = Label_power.Text & ", ACC " & Format(opora_10 * 10 * CInt("&H" & adc2) / CInt("&H" & adc_scale), "0.0")
+                    If (received_data_type = 2) Then
+                        Label_power.Text = "Питание прибора, В: " & Format(opora_10 * 10 * CInt("&H" & adc1) / CInt("&H" & adc_scale), "0.0")
+                        ' ACC voltage is added only when the combo index is 1 or below, which includes
+                        ' -1 when nothing is selected.
+                        If (Not ComboBox_device_type.SelectedIndex > 1) Then Label_power.Text = Label_power.Text & ", ACC " & Format(opora_10 * 10 * CInt("&H" & adc2) / CInt("&H" & adc_scale), "0.0")
 
-                    Label_adc1.Text = "ADC1, В: " & Format(opora_10 * 10 * CInt("&H" & arr(8).Substring(8, 4)) / CInt("&H" & adc_scale), "0.0")
-                    Label_adc2.Text = "ADC2, В: " & Format(opora_10 * 10 * CInt("&H" & arr(8).Substring(IButton_max, 4)) / CInt("&H" & adc_scale), "0.0")
-                    Label_adc3.Text = "ADC3, В: " & Format(opora_10 * 10 * CInt("&H" & arr(8).Substring(16, 4)) / CInt("&H" & adc_scale), "0.0")
+                        Label_adc1.Text = "ADC1, В: " & Format(opora_10 * 10 * CInt("&H" & arr(8).Substring(8, 4)) / CInt("&H" & adc_scale), "0.0")
+                        Label_adc2.Text = "ADC2, В: " & Format(opora_10 * 10 * CInt("&H" & arr(8).Substring(IButton_max, 4)) / CInt("&H" & adc_scale), "0.0")
+                        Label_adc3.Text = "ADC3, В: " & Format(opora_10 * 10 * CInt("&H" & arr(8).Substring(16, 4)) / CInt("&H" & adc_scale), "0.0")
+                    End If
 
                     ' This step runs once per upload request. uploadDone blocks repeats when later
                     ' reports still carry "UP". The server file named in tamper_kb1_norma is
@@ -626,6 +628,7 @@ Partial Public Class Form_main
                                 If k2.Length = 3 Then k2 = "0" & k2
                                 If k2.Length = 2 Then k2 = "00" & k2
                                 If k2.Length = 1 Then k2 = "000" & k2
+                                If k2.Length = 0 Then k2 = "0000"
                                 If (Mid(k2, 4, 1).Equals("0")) Then Label_rf_data.Text = Label_rf_data.Text & ", ПЕРИОДИЧЕСКИЙ СИГНАЛ"
                                 If (Mid(k2, 2, 1).Equals("0")) Then Label_rf_data.Text = Label_rf_data.Text & ", СЕНСОР - НАРУШЕН" Else Label_rf_data.Text = Label_rf_data.Text & ", СЕНСОР - норма"
                                 If (Mid(k2, 1, 1).Equals("0")) Then Label_rf_data.Text = Label_rf_data.Text & ", ТАМПЕР - НАРУШЕН" Else Label_rf_data.Text = Label_rf_data.Text & ", ТАМПЕР - норма"
