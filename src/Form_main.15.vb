@@ -428,7 +428,7 @@ Partial Public Class Form_main
             If res > 0 Then
                 ' Frame: "{", the IMEI field, "/COMMAND:", the code field with the command,
                 ' "/OKO-CONFIGURATOR}", then a newline. The field values are inserted unchecked,
-                ' and any send failure is swallowed.
+                ' and any send failure is shown in a message box.
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*#10;/OKO-CONFIGURATOR}" & vbNewLine)
             Else
                 str2 = "выкл"
@@ -438,7 +438,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
