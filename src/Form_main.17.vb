@@ -333,7 +333,7 @@ Partial Public Class Form_main
     Private Sub Label_input_1_state_Click(sender As Object, e As EventArgs) Handles Label_input_1_state.Click
         Try
             ' Nothing is sent unless client_start is set. A label with neither word also sends
-            ' nothing, and any exception from SendMessage is swallowed without a message.
+            ' nothing, and any exception from SendMessage is shown in a message box.
             If (client_start = False) Then Exit Sub
             Dim i As Integer
             Dim txt As String
@@ -359,7 +359,7 @@ Partial Public Class Form_main
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -386,7 +386,7 @@ Partial Public Class Form_main
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -411,7 +411,7 @@ Partial Public Class Form_main
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*9#39;/OKO-CONFIGURATOR}" & vbCrLf)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -437,7 +437,7 @@ Partial Public Class Form_main
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*9#49;/OKO-CONFIGURATOR}" & vbCrLf)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -463,7 +463,7 @@ Partial Public Class Form_main
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*9#59;/OKO-CONFIGURATOR}" & vbCrLf)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -489,7 +489,7 @@ Partial Public Class Form_main
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*9#69;/OKO-CONFIGURATOR}" & vbCrLf)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -515,7 +515,7 @@ Partial Public Class Form_main
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*9#79;/OKO-CONFIGURATOR}" & vbCrLf)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
