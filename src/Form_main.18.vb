@@ -21,7 +21,7 @@ Partial Public Class Form_main
             pos = InStr(Label_input_8_state.Text, test)
             If pos > 0 Then
                 ' The frame carries the IMEI and access code exactly as typed, followed by a line
-                ' break. Any error while sending is swallowed, so a failed click shows no message.
+                ' break. Any error while sending is shown in a message box.
                 connClient.SendMessage("{" & TextBox_imei.Text & "/COMMAND:" & TextBox_code_.Text & "*9#80;/OKO-CONFIGURATOR}" & vbNewLine)
                 Return
             End If
@@ -32,6 +32,7 @@ Partial Public Class Form_main
                 Return
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -70,6 +71,7 @@ Partial Public Class Form_main
                 Return
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
