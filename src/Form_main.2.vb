@@ -333,7 +333,7 @@ Partial Public Class Form_main
                         RichTextBox1_.Text = Mid(RichTextBox1_.Text, 3800)
                         ' A timestamp line is added only when the chunk ends with CR followed by a
                         ' byte equal to devision, so the stamp follows a line ending.
-                        If (RXBuffer(len - 2) = 13) And (RXBuffer(len - 1) = devision) Then
+                        If len >= 2 AndAlso ((RXBuffer(len - 2) = 13) And (RXBuffer(len - 1) = devision)) Then
                             Dim d As Date = Date.Now
                             Dim each_year_info = vbCrLf & "Configurator_date: " & d & END_OF_LINE
                             Dim buf(each_year_info.Length) As Byte
