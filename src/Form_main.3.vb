@@ -67,7 +67,7 @@ Partial Public Class Form_main
             SaveFileDialog1.FileName = t1
             SaveFileDialog1.InitialDirectory = Label_path.Text
             If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                Using fstream As New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.OpenOrCreate)
+                Using fstream As New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create)
                     fstream.Write(Config, 0, Config.Length)
                 End Using
             End If
@@ -116,6 +116,8 @@ Partial Public Class Form_main
             End If
 
         Catch ex As Exception
+            Button_upload.Enabled = True
+            MsgBox(ex.Message)
         End Try
     End Sub
 
