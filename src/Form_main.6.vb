@@ -371,7 +371,7 @@ Partial Public Class Form_main
                     ' Keeps the value within -127 to 127, the signed byte range without -128. Up
                     ' to four characters leaves room for "-127". Five characters, as in "00005",
                     ' reset the value to 5.
-                    If CInt(textt) > 127 Or CInt(textt) < -127 Or Len(textt) > 4 Then
+                    If Len(textt) > 4 OrElse CInt(textt) > 127 OrElse CInt(textt) < -127 Then
                         TextBox_radio_Tmin.Text = 5
                     End If
                 End If
@@ -418,7 +418,7 @@ Partial Public Class Form_main
                 Else
                     ' Allowed range is -127 to 127 and at most four characters. Anything else
                     ' resets the box to T_MAX.
-                    If CInt(textt) > 127 Or CInt(textt) < -127 Or Len(textt) > 4 Then
+                    If Len(textt) > 4 OrElse CInt(textt) > 127 OrElse CInt(textt) < -127 Then
                         TextBox_radio_Tmax.Text = T_MAX
                     End If
                 End If
