@@ -39,12 +39,12 @@ Partial Public Class Form_main
 
                 ' A lone sign or an empty prefix is left in the box as typed and stored as the
                 ' fallback below. Otherwise the value must lie in -127..127 and be at most four
-                ' characters long, so "-127" passes but "00127" is reset to 99. Or does not
-                ' short-circuit, so both CInt calls run. A digit run too long for Integer makes
-                ' CInt throw; the catch shows the message and the stored value stays as it was.
+                ' characters long, so "-127" passes but "00127" is reset to 99. The length is
+                ' checked first and OrElse skips both CInt calls for a longer text, so a digit run
+                ' too long for Integer is reset to 99 as well.
                 If (buf_Temp_0 = "-" Or buf_Temp_0 = "+" Or buf_Temp_0 = "") Then
 
-                ElseIf CInt(buf_Temp_0) > 127 Or CInt(buf_Temp_0) < -127 Or Len(buf_Temp_0) > 4 Then
+                ElseIf Len(buf_Temp_0) > 4 OrElse CInt(buf_Temp_0) > 127 OrElse CInt(buf_Temp_0) < -127 Then
                     Me.TextBox_radio_Tn.Text = CStr(DS1820_8_MIN_MAX_W)
                 End If
             Else
@@ -208,7 +208,7 @@ Partial Public Class Form_main
 
                 If (buf_Temp_0 = "-" Or buf_Temp_0 = "+" Or buf_Temp_0 = "") Then
 
-                ElseIf CInt(buf_Temp_0) > 127 Or CInt(buf_Temp_0) < -127 Or Len(buf_Temp_0) > 4 Then
+                ElseIf Len(buf_Temp_0) > 4 OrElse CInt(buf_Temp_0) > 127 OrElse CInt(buf_Temp_0) < -127 Then
                     Me.TextBox_termo_Tmin.Text = CStr(5)
                 End If
             Else
@@ -255,7 +255,7 @@ Partial Public Class Form_main
 
                 If (buf_Temp_0 = "-" Or buf_Temp_0 = "+" Or buf_Temp_0 = "") Then
 
-                ElseIf CInt(buf_Temp_0) > 127 Or CInt(buf_Temp_0) < -127 Or Len(buf_Temp_0) > 4 Then
+                ElseIf Len(buf_Temp_0) > 4 OrElse CInt(buf_Temp_0) > 127 OrElse CInt(buf_Temp_0) < -127 Then
                     Me.TextBox_termo_Tmax.Text = CStr(T_MAX)
 
                 End If
@@ -302,7 +302,7 @@ Partial Public Class Form_main
 
                 If (buf_Temp_0 = "-" Or buf_Temp_0 = "+" Or buf_Temp_0 = "") Then
 
-                ElseIf CInt(buf_Temp_0) > 127 Or CInt(buf_Temp_0) < -127 Or Len(buf_Temp_0) > 4 Then
+                ElseIf Len(buf_Temp_0) > 4 OrElse CInt(buf_Temp_0) > 127 OrElse CInt(buf_Temp_0) < -127 Then
                     Me.TextBox_termo_Tn.Text = CStr(DS1820_8_MIN_MAX_W)
                 End If
             Else
