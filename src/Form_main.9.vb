@@ -555,10 +555,9 @@ Partial Public Class Form_main
                     TextBox_Port1.Text = "80"
                 Else
                     ' "70000" becomes "80". Leading zeros survive, so "0080" stays as typed, and 0
-                    ' is accepted. A digit string above the Integer range, such as eleven digits,
-                    ' makes CInt throw. The catch below then shows the message and the text is
-                    ' left as typed.
-                    If CInt(tmp) > 65535 Then
+                    ' is accepted. A digit string with more than five significant digits, such as
+                    ' eleven digits, also becomes "80" without being converted.
+                    If tmp.TrimStart("0"c).Length > 5 OrElse CInt(tmp) > 65535 Then
                         TextBox_Port1.Text = "80"
                     End If
                 End If
