@@ -77,7 +77,7 @@ Partial Public Class Form_main
                         TextBox_filtr_len.Text = "10"
                     End If
                 Else
-                    If (CInt(s) > 65535) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > 65535) Then
                         If (sensor = (devision)) Then
                             TextBox_filtr_len.Text = "1000"
                         Else
@@ -123,7 +123,7 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_filtr_AKB_len.Text = "6000"
                 Else
-                    If (CInt(s) > 65535) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > 65535) Then
                         TextBox_filtr_AKB_len.Text = "6000"
                     End If
                 End If
@@ -156,7 +156,7 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_vxod_timeout.Text = "30"
                 Else
-                    If (CInt(s) > IN_7_8_GROUP_W) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > IN_7_8_GROUP_W) Then
                         TextBox_vxod_timeout.Text = "30"
                     End If
                 End If
@@ -191,7 +191,7 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_radio_timeout.Text = "30"
                 Else
-                    If (CInt(s) > IN_7_8_GROUP_W) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > IN_7_8_GROUP_W) Then
                         TextBox_radio_timeout.Text = "30"
                     End If
                 End If
@@ -229,7 +229,7 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_output_len.Text = "0"
                 Else
-                    If (CInt(s) > 65535) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > 65535) Then
                         TextBox_output_len.Text = "0"
                     End If
                 End If
@@ -305,7 +305,7 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_balance_level.Text = "0"
                 Else
-                    If (CInt(s) > 65535) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > 65535) Then
                         TextBox_balance_level.Text = "0"
                     End If
                 End If
@@ -351,7 +351,7 @@ Partial Public Class Form_main
                 If s = "" Then
                     TextBox_jumming_beep.Text = "0"
                 Else
-                    If (CInt(s) > IN_7_8_GROUP_W) Then
+                    If (Len(s.TrimStart("0"c)) > 5 OrElse CInt(s) > IN_7_8_GROUP_W) Then
                         TextBox_jumming_beep.Text = "0"
                     End If
                 End If

@@ -33,9 +33,9 @@ Partial Public Class Form_main
                 If temp_ = "" Then
                     TextBox_external_bbp.Text = "0"
                 Else
-                    ' A digit string beyond the Integer range makes CInt throw OverflowException.
-                    ' The Catch below shows the message and leaves the text as typed.
-                    If CInt(temp_) > IN_7_8_GROUP_W Then
+                    ' A digit string with more than five significant digits is past the range,
+                    ' so it is reset without being converted.
+                    If Len(temp_.TrimStart("0"c)) > 5 OrElse CInt(temp_) > IN_7_8_GROUP_W Then
                         TextBox_external_bbp.Text = "0"
                     End If
                 End If
@@ -140,7 +140,7 @@ Partial Public Class Form_main
                 If temp_.TrimStart("0"c) = "" Then
                     TextBox_radio_hyst.Text = "2"
                 Else
-                    If CInt(temp_) > IN_7_8_GROUP_W Then
+                    If Len(temp_.TrimStart("0"c)) > 5 OrElse CInt(temp_) > IN_7_8_GROUP_W Then
                         TextBox_radio_hyst.Text = "2"
                     End If
                 End If
@@ -180,7 +180,7 @@ Partial Public Class Form_main
                 If temp_.TrimStart("0"c) = "" Then
                     TextBox_termo_hyst.Text = "2"
                 Else
-                    If CInt(temp_) > IN_7_8_GROUP_W Then
+                    If Len(temp_.TrimStart("0"c)) > 5 OrElse CInt(temp_) > IN_7_8_GROUP_W Then
                         TextBox_termo_hyst.Text = "2"
                     End If
                 End If
@@ -406,7 +406,7 @@ Partial Public Class Form_main
                 If temp_ = "" Then
                     TextBox_Port2.Text = ""
                 Else
-                    If CInt(temp_) > 65535 Then
+                    If Len(temp_.TrimStart("0"c)) > 5 OrElse CInt(temp_) > 65535 Then
                         TextBox_Port2.Text = ""
                     End If
                 End If

@@ -769,10 +769,9 @@ Partial Public Class Form_main
                         TextBox_output_len_ext0.Text = "0"
                     Else
                         ' The length must fit in 16 bits, so anything above 65535 is replaced by
-                        ' "0" rather than clamped: "70000" becomes "0". A digit string too long
-                        ' for Integer makes CInt throw. The message box then shows the error and
-                        ' pulse_len keeps its previous value.
-                        If CInt(len_text) > 65535 Then
+                        ' "0" rather than clamped: "70000" becomes "0". A digit string with more
+                        ' than five significant digits becomes "0" without being converted.
+                        If Len(len_text.TrimStart("0"c)) > 5 OrElse CInt(len_text) > 65535 Then
                             TextBox_output_len_ext0.Text = "0"
                         End If
                     End If

@@ -237,7 +237,7 @@ Partial Public Class Form_main
                     TextBox_vxod_delay_ext0.Text = "0"
                 Else
                     ' A value above IN_7_8_GROUP_W is reset to "0", not clamped to the limit.
-                    If (CInt(vxod_delay) > IN_7_8_GROUP_W) Then
+                    If (Len(vxod_delay.TrimStart("0"c)) > 5 OrElse CInt(vxod_delay) > IN_7_8_GROUP_W) Then
                         TextBox_vxod_delay_ext0.Text = "0"
                     End If
                 End If
@@ -249,8 +249,6 @@ Partial Public Class Form_main
                 End If
             End If
 
-            ' A digit string too long for Integer makes CInt throw OverflowException. The message
-            ' box then shows, and delay keeps its previous value.
             ext0_vxod_cfg(sensor - 1).delay = CInt(TextBox_vxod_delay_ext0.Text)
 
         Catch ex As Exception
@@ -278,7 +276,7 @@ Partial Public Class Form_main
                     TextBox_filtr_len_ext0.Text = "10"
 
                 Else
-                    If (CInt(filtr) > IN_7_8_GROUP_W) Then
+                    If (Len(filtr.TrimStart("0"c)) > 5 OrElse CInt(filtr) > IN_7_8_GROUP_W) Then
                         TextBox_filtr_len_ext0.Text = "10"
                     End If
                 End If
@@ -311,7 +309,7 @@ Partial Public Class Form_main
                 If (vxod_timeout = "") Then
                     TextBox_vxod_timeout_ext0.Text = "30"
                 Else
-                    If (CInt(vxod_timeout) > IN_7_8_GROUP_W) Then
+                    If (Len(vxod_timeout.TrimStart("0"c)) > 5 OrElse CInt(vxod_timeout) > IN_7_8_GROUP_W) Then
                         TextBox_vxod_timeout_ext0.Text = "30"
                     End If
                 End If

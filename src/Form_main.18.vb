@@ -106,9 +106,9 @@ Partial Public Class Form_main
                 If test = "" Then
                     Me.TextBox_counters_timeout_len.Text = "120"
                 Else
-                    ' Values above IN_7_8_GROUP_W (255) fall back to 120. A digit string too long
-                    ' for CInt throws, and the Catch shows the message.
-                    If CInt(test) > IN_7_8_GROUP_W Then
+                    ' Values above IN_7_8_GROUP_W (255) fall back to 120, and so does a digit
+                    ' string with more than five significant digits, without being converted.
+                    If Len(test.TrimStart("0"c)) > 5 OrElse CInt(test) > IN_7_8_GROUP_W Then
                         Me.TextBox_counters_timeout_len.Text = "120"
                     End If
                 End If
@@ -160,7 +160,7 @@ Partial Public Class Form_main
                     Me.TextBox_send_period.Text = "1"
                 Else
                     ' Values above OWNER8_PHONE_W7 (63) fall back to 1.
-                    If CInt(test) > OWNER8_PHONE_W7 Then
+                    If Len(test.TrimStart("0"c)) > 5 OrElse CInt(test) > OWNER8_PHONE_W7 Then
                         Me.TextBox_send_period.Text = "1"
                     End If
                 End If
@@ -225,7 +225,7 @@ Partial Public Class Form_main
                 Else
                     ' &HFFFF is 65535, the largest TCP/UDP port number. Values above it fall back
                     ' to 25001.
-                    If CInt(test) > &HFFFF Then
+                    If Len(test.TrimStart("0"c)) > 5 OrElse CInt(test) > &HFFFF Then
                         Me.TextBox_port.Text = "25001"
                     End If
                 End If

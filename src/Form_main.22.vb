@@ -310,7 +310,7 @@ Partial Public Class Form_main
                 If (vxod_delay = "") Then
                     TextBox_vxod_delay_ext.Text = "0"
                 Else
-                    If (CInt(vxod_delay) > IN_7_8_GROUP_W) Then
+                    If (Len(vxod_delay.TrimStart("0"c)) > 5 OrElse CInt(vxod_delay) > IN_7_8_GROUP_W) Then
                         TextBox_vxod_delay_ext.Text = "0"
                     End If
                 End If
@@ -344,7 +344,7 @@ Partial Public Class Form_main
                 If (vxod_timeout = "") Then
                     TextBox_vxod_timeout_ext.Text = "30"
                 Else
-                    If (CInt(vxod_timeout) > IN_7_8_GROUP_W) Then
+                    If (Len(vxod_timeout.TrimStart("0"c)) > 5 OrElse CInt(vxod_timeout) > IN_7_8_GROUP_W) Then
                         TextBox_vxod_timeout_ext.Text = "30"
                     End If
                 End If
@@ -376,7 +376,7 @@ Partial Public Class Form_main
                     TextBox_filtr_len_ext.Text = "10"
 
                 Else
-                    If (CInt(filtr) > IN_7_8_GROUP_W) Then
+                    If (Len(filtr.TrimStart("0"c)) > 5 OrElse CInt(filtr) > IN_7_8_GROUP_W) Then
                         TextBox_filtr_len_ext.Text = "10"
                     End If
                 End If
@@ -527,7 +527,7 @@ Partial Public Class Form_main
                     If len_text = "" Then
                         TextBox_output_len_ext.Text = "0"
                     Else
-                        If CInt(len_text) > 65535 Then
+                        If Len(len_text.TrimStart("0"c)) > 5 OrElse CInt(len_text) > 65535 Then
                             TextBox_output_len_ext.Text = "0"
                         End If
                     End If
@@ -636,7 +636,7 @@ Partial Public Class Form_main
                 If temp_ = "" Then
                     TextBox_adc_Vmin.Text = "0"
                 Else
-                    If CInt(temp_) > IN_7_8_GROUP_W Then
+                    If Len(temp_.TrimStart("0"c)) > 5 OrElse CInt(temp_) > IN_7_8_GROUP_W Then
                         TextBox_adc_Vmin.Text = "0"
                     End If
                 End If
@@ -671,7 +671,7 @@ Partial Public Class Form_main
                 If temp_ = "" Then
                     TextBox_adc_Vmax.Text = "0"
                 Else
-                    If CInt(temp_) > IN_7_8_GROUP_W Then
+                    If Len(temp_.TrimStart("0"c)) > 5 OrElse CInt(temp_) > IN_7_8_GROUP_W Then
                         TextBox_adc_Vmax.Text = "0"
                     End If
                 End If

@@ -102,11 +102,11 @@ Partial Public Class Form_main
                 If gg = "" Then
                     TextBox_gprs_period.Text = "0"
                 Else
-                    If CInt(gg) > 99 Then
+                    If Val(gg) > 99 Then
                         ' Worked example for a third digit: "123" gives 123 / 10 = 12.3 as Text.
                         ' The re-raised handler then stops at the decimal separator and leaves
                         ' "12". So the value stays at two digits, 0..99.
-                        TextBox_gprs_period.Text = CInt(gg) / 10
+                        TextBox_gprs_period.Text = Val(gg) / 10
                     End If
                 End If
             Else
