@@ -101,16 +101,13 @@ Public Class ConnectedClient
 
 
     Public Sub SendMessage(ByVal msg As String)
-        Try
-            SyncLock mClient.GetStream
-                'Lock the stream then write to it.
-                Dim writer As New StreamWriter(mClient.GetStream)
-                writer.Write(msg)
-                writer.Flush()
-            End SyncLock
-        Catch ex As Exception
-
-        End Try
+        'A failed send is thrown to the caller, which tells the user.
+        SyncLock mClient.GetStream
+            'Lock the stream then write to it.
+            Dim writer As New StreamWriter(mClient.GetStream)
+            writer.Write(msg)
+            writer.Flush()
+        End SyncLock
     End Sub
 
     Public Event dataReceived(ByVal sender As ConnectedClient, ByVal message As String, ByVal remove_client As Boolean, ByVal imei As String)

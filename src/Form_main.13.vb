@@ -488,6 +488,7 @@ sysparam_ini:
                         Dim connClient1 As New ConnectedClient(client1, Me, True)
                         AddHandler connClient1.dataReceived, AddressOf messageReceived
                         clients.Add(connClient1)
+                        connClient = connClient1
 
                         connClient1.imei = TextBox_imei.Text
                         connClient1.SendMessage("{" + TextBox_imei.Text + "/COMMAND:;" + "/OKO-CONFIGURATOR}" + vbNewLine)
