@@ -83,6 +83,7 @@ Partial Public Class Form_main
                 End If
             End If
         Catch ex As Exception
+            Button_download.Enabled = True
             MsgBox(ex.Message)
         End Try
     End Sub
