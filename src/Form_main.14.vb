@@ -63,7 +63,8 @@ Partial Public Class Form_main
 
                     Dim bits8 As String = ""
                     Dim states As Integer = 200
-                    Dim termo_data As String = ""
+                    ' Only type 2 carries temperatures. The others show every sensor as "80", no reading.
+                    Dim termo_data As String = "8080808080808080"
                     Dim gsm As Integer = 0
 
                     Dim adc1 As String = ""
