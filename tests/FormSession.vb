@@ -59,6 +59,11 @@ Public Class FormSession
         Return Nothing
     End Function
 
+    ' Clicks as the user does, also on a control of a page that is not shown.
+    Public Shared Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+    End Sub
+
     Public Shared Sub Pump(ByVal milliseconds As Integer)
         Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
         While Date.Now < until
@@ -77,14 +82,22 @@ Public Class FormSession
     End Function
 
     Private Sub Answer(sender As Object, e As EventArgs)
-        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If open.GetType().Name = "MessageBoxForm" And open.Visible Then
-                Shown.Add(CStr(open.GetType().GetField("msgbox_text", Hidden).GetValue(open)))
-                open.Close()
-            ElseIf open.GetType().Name = "DialogForm" And open.Visible Then
+        Dim visible As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(open) open.Visible).ToList()
+        ' A question of the file dialog itself, whether to replace a file, is answered but not kept.
+        Dim dialogOpen As Boolean = visible.Any(Function(open) open.GetType().Name = "DialogForm")
+        For Each open As Form In visible
+            If open.GetType().Name = "MessageBoxForm" Then
+                If Not dialogOpen Then Shown.Add(CStr(open.GetType().GetField("msgbox_text", Hidden).GetValue(open)))
+                open.DialogResult = DialogResult.OK
+                Return
+            End If
+        Next
+        For Each open As Form In visible
+            If open.GetType().Name = "DialogForm" Then
                 Dim dialog As Object = open.GetType().GetField("owner", Hidden).GetValue(open)
                 CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = FileToAnswer
-                CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
+                ' Clicked after this tick, so that a question it raises is answered by the next.
+                open.BeginInvoke(New MethodInvoker(AddressOf CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick))
             End If
         Next
     End Sub

@@ -179,4 +179,17 @@ Public Class ModemTests
             Assert.Empty(session.Shown)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AOneByteChunkOnceTheLogBoxIsFullIsLogged()
+        Using session As New FormSession()
+            Dim form As Form_main = session.Form
+            session.SetMember("File_Name_log", IO.Path.GetTempFileName())
+            session.SetMember("Mode", 0)
+            form.RichTextBox1.Text = New String("x"c, 4001)
+            session.CallMember("ReadData", New Byte() {65}, 1)
+            Assert.Equal(New String("x"c, 202) & "A", form.RichTextBox1.Text)
+            Assert.Empty(session.Shown)
+        End Using
+    End Sub
 End Class

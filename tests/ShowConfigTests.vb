@@ -144,6 +144,8 @@ Public Class ShowConfigTests
             Assert.Equal("7001", form.TextBox_port.Text)
             Assert.Equal(2, form.ComboBox_counter_type.SelectedIndex)
             Assert.Equal("115200", form.ComboBox_uart_baud.Text)
+            ' Saving over a longer file leaves nothing of it behind.
+            IO.File.WriteAllBytes(again, New Byte(9999) {})
             session.FileToAnswer = again
             form.Button_save_file.PerformClick()
             Assert.Equal(IO.File.ReadAllBytes(path), IO.File.ReadAllBytes(again))
