@@ -75,7 +75,7 @@ Partial Public Class Form_main
         End Try
     End Sub
 
-    Private Sub Label6_Click(sender As Object, e As EventArgs) Handles Label_vxod_timeout_.Click
+    Private Sub Label_vxod_timeout__Click(sender As Object, e As EventArgs) Handles Label_vxod_timeout_.Click
 
     End Sub
 
@@ -267,7 +267,7 @@ Partial Public Class Form_main
         End Try
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button_refresh_ports.Click
+    Private Sub Button_refresh_ports_Click(sender As Object, e As EventArgs) Handles Button_refresh_ports.Click
         ' A blank first entry is selected so that no port is chosen until the user picks one.
         ' Find_Ports then fills in the rest of the list.
         ComboBox_port.Items.Clear()
