@@ -9,14 +9,15 @@ Public Class ConnectedClient
     Private Const MESSAGE_DELIMITER As Char = ControlChars.Lf
 
 
-    Public Sub New(ByVal client As TcpClient, ByVal parentForm As Form_main, ByVal TCP_client_mode As Boolean)
+    Public Sub New(ByVal client As TcpClient, ByVal parentForm As Form_main, ByVal TCP_client_mode As Boolean, ByVal handler As dataReceivedEventHandler)
         mParentForm = parentForm
         mClient = client
         mTCP_client_mode = TCP_client_mode
         'Setup the read thread.
         readThread = New System.Threading.Thread(AddressOf doRead)
         readThread.IsBackground = True
-        'start the thread.
+        'start the thread once the handler is attached, so no message or removal is raised unheard.
+        AddHandler dataReceived, handler
         readThread.Start()
     End Sub
 

@@ -413,8 +413,7 @@ sysparam_ini:
                 Label_current_data.Visible = True
                 Label_current_data.Text = ""
 
-                connClient = New ConnectedClient(client, Me, True)
-                AddHandler connClient.dataReceived, AddressOf messageReceived
+                connClient = New ConnectedClient(client, Me, True, AddressOf messageReceived)
                 clients.Add(connClient)
 
                 connClient.imei = TextBox_imei.Text
@@ -485,8 +484,7 @@ sysparam_ini:
                     If TextBox_imei.Text = imei Then
 
                         Dim client1 = New TcpClient(online_server, online_server_port)
-                        Dim connClient1 As New ConnectedClient(client1, Me, True)
-                        AddHandler connClient1.dataReceived, AddressOf messageReceived
+                        Dim connClient1 As New ConnectedClient(client1, Me, True, AddressOf messageReceived)
                         clients.Add(connClient1)
                         connClient = connClient1
 
