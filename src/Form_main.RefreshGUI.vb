@@ -109,6 +109,7 @@ Partial Public Class Form_main
                         ' The tamper bit is inverted here and for type 2, but type 3 takes it as
                         ' is.
                         tamper_is_no = Not CBool(bits8.Substring(4, 1))
+                        power_ext0_is_on = Not tamper_is_no
                         power_220_is_on = bits8.Substring(5, 1)
                         vxod_alarm(1) = bits8.Substring(6, 1)
                         vxod_alarm(0) = bits8.Substring(7, 1)
@@ -170,8 +171,9 @@ Partial Public Class Form_main
                         nogroup1_is_on = Not CBool(bits8.Substring(2, 1))
                         tamper_is_no = Not CBool(bits8.Substring(4, 1))
                         power_220_is_on = bits8.Substring(5, 1)
-                        ' This bit, not tamper_is_no, drives the tamper label further down.
-                        ' tamper_is_no only feeds the low-battery warning on the mains label.
+                        ' In type 2 this bit, not tamper_is_no, drives the tamper label further
+                        ' down, and tamper_is_no only feeds the low-battery warning on the mains
+                        ' label.
                         power_ext0_is_on = bits8.Substring(3, 1)
 
                         bits8 = hex_8bits(arr(4).Substring(2, 2))
@@ -242,6 +244,7 @@ Partial Public Class Form_main
                         accum_is_on = bits8.Substring(0, 1)
                         power_220_is_on = bits8.Substring(1, 1)
                         tamper_is_no = bits8.Substring(2, 1)
+                        power_ext0_is_on = Not tamper_is_no
                         output_is_on(0) = bits8.Substring(5, 1)
                         output_is_on(1) = bits8.Substring(6, 1)
                         output_is_on(2) = bits8.Substring(7, 1)
